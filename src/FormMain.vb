@@ -20,6 +20,12 @@ Partial Public Class FormMain
     Private _WinSts As String
     Friend WithEvents _KMH As New OzKMHook.MyKeyMouseHook
 
+    Public Sub New()
+        ' Me_Resize shows the form while it is built, and Mono raises Shown at once.
+        _FormMain = Me
+        InitializeComponent()
+    End Sub
+
     Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' ----------------------------------------------------
@@ -407,6 +413,7 @@ Partial Public Class FormMain
 
                 If _CurDirPos > _WorkDir.Count Then _CurDirPos = 1
                 _LB_Dir.SelectedIndex = _CurDirPos - 1
+                _LB_File.SelectedIndex = _CurFilePos - 1
 
             ElseIf e.KeyCode = Keys.Up AndAlso _CurFilePos >= 1 Then
                 _CurFilePos -= 1

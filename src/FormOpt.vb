@@ -56,7 +56,7 @@ Public Class FormOpt
             _LB_Master.Items.Clear()
             For Each _FullName As String In IO.Directory.GetFiles(_MyPass, "EldeNor_List_*.txt")
                 _Full = _FullName
-                _Name = System.IO.Path.GetFileNameWithoutExtension(_Full).Substring(10)
+                _Name = System.IO.Path.GetFileNameWithoutExtension(_Full).Substring(13)
                 If _Name <> "" Then
                     _LB_Master.Items.Add(_Name)
                     ' Setting SelectedIndex raises _LB_Master_IndexChanged, which loads that
@@ -234,6 +234,7 @@ Public Class FormOpt
             _DispFile = _ChkB_File.Checked
             _RB_File_LU.Enabled = _DispFile
             _RB_File_LD.Enabled = _DispFile
+            If Not _InSet Then _SetImage()
         Catch Ex As Exception
             _LogOut(Ex)
         End Try
@@ -576,6 +577,7 @@ Public Class FormOpt
 
             ' _RqDisp is the index the box-size handlers use into _DispRectList.
             _RqDisp = _CbBx_Disp.SelectedIndex
+            If Not _InSet Then _SetImage()
 
         Catch Ex As Exception
             _LogOut(Ex)

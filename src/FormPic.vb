@@ -58,6 +58,7 @@ Public Class FormPic
             End If
             ' _PicRect follows the window bounds on every move and resize.
             _PicRect = Me.Bounds
+            _SetRect()
             ResumeLayout()
         Catch ex As Exception
             _LogOut(ex)
@@ -67,6 +68,7 @@ Public Class FormPic
     Private Sub Me_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.LocationChanged
         Try
             _PicRect = Me.Bounds
+            _SetRect()
         Catch ex As Exception
             _LogOut(ex)
         End Try
@@ -224,6 +226,22 @@ Public Class FormPic
             Return True
         End Get
     End Property
+
+    ''' <summary>
+    ''' The click zones in screen coordinates: narrow strips inside the four edges of the drawn
+    ''' image, and the upper and lower thirds of the window.
+    ''' </summary>
+    Public Sub _SetRect()
+        Const E As Integer = 8
+        Dim R As Rectangle = _PB.RectangleToScreen(_PB.OzDisplayRectangle)
+        _FitRect(0) = New Rectangle(R.Left, R.Top, R.Width, E)
+        _FitRect(1) = New Rectangle(R.Left, R.Bottom - E, R.Width, E)
+        _FitRect(2) = New Rectangle(R.Left, R.Top, E, R.Height)
+        _FitRect(3) = New Rectangle(R.Right - E, R.Top, E, R.Height)
+        Dim W As Rectangle = RectangleToScreen(ClientRectangle)
+        _UpRect = New Rectangle(W.Left, W.Top, W.Width, W.Height \ 3)
+        _BtmRect = New Rectangle(W.Left, W.Bottom - W.Height \ 3, W.Width, W.Height \ 3)
+    End Sub
 
 #End Region
 
@@ -397,6 +415,7 @@ Public Class FormPic
             ' The fade buffers are recreated at the new size so they always match the picture.
             _FdBMP1 = New Bitmap(_PB.Width, _PB.Height)
             _FdBMP2 = New Bitmap(_PB.Width, _PB.Height)
+            _FdBMP3 = New Bitmap(_PB.Width, _PB.Height)
         Catch ex As Exception
             _LogOut(ex)
         End Try
