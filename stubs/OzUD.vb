@@ -30,6 +30,12 @@ Namespace OzUD
             RaiseEvent ValueChanged(Me, New ValueChangedEventArgs)
         End Sub
 
+        ' Mono lays the text under the arrows; the text ends where they begin.
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            If Controls.Count = 2 Then Controls(1).Width = Controls(0).Left
+        End Sub
+
         ' Set by the designer and read by nobody.
         Public Property AddButtonColor As Color
         Public Property SubButtonColor As Color
