@@ -330,6 +330,7 @@ Public Module ModMain
             ._PB2.OzImageFile = _NextFile
             ._L_Name_Up.Text = IO.Path.GetFileName(_SelFile)
             ._L_Name_Low.Text = ._L_Name_Up.Text
+            ._L_Name_Low.Location = New Point(0, Sz.Height - 14)
             ._L_Name_Up.Visible = _DispFile AndAlso _FileUp
             ._L_Name_Low.Visible = _DispFile AndAlso Not _FileUp
         End With

@@ -87,6 +87,7 @@ Public Class PictureTests
             Assert.Equal(_Path("A/a2.png"), ._PB2.OzImageFile)
             Assert.Equal("a1.jpg", ._L_Name_Low.Text)
             Assert.True(._L_Name_Low.Visible)
+            Assert.Equal(286, ._L_Name_Low.Top)
             Assert.False(._L_Name_Up.Visible)
             _FormOpt._ChkB_File.Checked = False
             Assert.False(._L_Name_Low.Visible)
