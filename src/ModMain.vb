@@ -139,7 +139,8 @@ Public Module ModMain
             FI.SetValue(Nothing, ComponentModel.TypeDescriptor.GetConverter(FI.FieldType).ConvertFromInvariantString(V))
         Next
 
-        If _MainW > 0 AndAlso _MainH > 0 Then _FormMain.Size = New Size(_MainW, _MainH)
+        ' The saved size, grown only, as the main window's AutoSize does.
+        _FormMain.Size = New Size(Math.Max(_MainW, _FormMain.Width), Math.Max(_MainH, _FormMain.Height))
         _FormMain._Prg.Maximum = _IntTim
         Dim FilePos As Integer = _CurFilePos
         _FormOpt._SetVal()
