@@ -45,6 +45,10 @@ Public Class ShowTests
         Assert.False(_RunSts)
         Assert.False(_FormMain._Tim.Enabled)
         Assert.Same(_NI_IconN, _FormMain._NI.Icon)
+        _FormMain._MI_Start.PerformClick()
+        Assert.True(_FormMain._Tim.Enabled)
+        _FormMain._MI_Stop.PerformClick()
+        Assert.False(_FormMain._Tim.Enabled)
     End Sub
 
     <Fact>
@@ -123,7 +127,7 @@ Public Class ShowTests
     End Sub
 
     <Fact>
-    Public Sub _Hiding_StopsTheShowAndThePauseKeyBringsThePictureBack()
+    Public Sub _Hiding_StopsTheShowAndThePauseKeyOrTrayIconBringsThePictureBack()
         _Fresh("_SelMast=M")
         _FormMain._RunClick()
         _PicKey(Keys.Escape)
@@ -141,6 +145,10 @@ Public Class ShowTests
         Assert.False(_FormPic.Visible)
         _FormMain._MI_Reset.PerformClick()
         Assert.True(_FormMain._KMH.PreFilterMessage(Pause))
+        Assert.True(_FormPic.Visible)
+        _FormMain._MI_Hide.PerformClick()
+        Assert.False(_FormPic.Visible)
+        _Raise(_FormMain, "_NI_MouseDown", _FormMain._NI, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.True(_FormPic.Visible)
     End Sub
 

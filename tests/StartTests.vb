@@ -29,9 +29,12 @@ Public Class StartTests
         _FormOpt._RB_Pic_LT.Checked = True
         _FormOpt._ChkB_File.Checked = True
         _FormOpt._TB_Pass.Text = "skip"
+        _FormOpt._B_Close.PerformClick()
+        Assert.True(IO.File.Exists(IO.Path.Combine(_Dir, "EldeNor.ini")))
         _FormMain._LB_Dir.SelectedIndex = 1
         _FormMain._LB_File.SelectedIndex = 1
-        _FormOpt._B_Close.PerformClick()
+        _PicKey(Keys.Q)
+        Assert.False(_FormMain.Visible)
 
         _BoxW = 0
         _Restart()
