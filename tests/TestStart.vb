@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Starts the program as Sub Main does, in a program folder of its own made for each test.
 Friend Module TestStart
 
@@ -62,7 +60,7 @@ Friend Module TestStart
 
     ' Calls a form's private handler as its event would.
     Friend Sub _Raise(ByVal form As Object, ByVal handler As String, ByVal sender As Object, ByVal e As EventArgs)
-        form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {sender, e})
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {sender, e})
     End Sub
 
     ' A key released in the picture window.
@@ -71,7 +69,7 @@ Friend Module TestStart
     End Sub
 
     Friend Function _Field(Of T)(ByVal form As Object, ByVal name As String) As T
-        Return CType(form.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), T)
+        Return CType(form.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), T)
     End Function
 
     Friend Function _Log() As String
