@@ -54,7 +54,7 @@ Public Class FormOpt
 
 
             _LB_Master.Items.Clear()
-            For Each _FullName As String In IO.Directory.GetFiles(_MyPass, "EldeNor_List_*.txt")
+            For Each _FullName As String In IO.Directory.GetFiles(_MyPass, "EldeNor_List_*.txt").OrderBy(Function(F) F, StringComparer.OrdinalIgnoreCase)
                 _Full = _FullName
                 _Name = System.IO.Path.GetFileNameWithoutExtension(_Full).Substring(13)
                 If _Name <> "" Then

@@ -2,7 +2,7 @@
 Public Class ListTests
 
     Private Function _Masters() As String()
-        Return _FormOpt._LB_Master.Items.Cast(Of String)().OrderBy(Function(N) N).ToArray()
+        Return _FormOpt._LB_Master.Items.Cast(Of String)().ToArray()
     End Function
 
     <Fact>
@@ -12,22 +12,22 @@ Public Class ListTests
         _FormOpt._TB_Mst.Text = ""
         _FormOpt._B_AddM.PerformClick()
         Assert.Equal({"M"}, _Masters())
-        For Each N As String In {"Trip", "Home"}
+        For Each N As String In {"trip", "Home"}
             _FormOpt._TB_Mst.Text = N
             _FormOpt._B_AddM.PerformClick()
         Next
-        Assert.True(IO.File.Exists(_Path("EldeNor_List_Trip.txt")))
+        Assert.True(IO.File.Exists(_Path("EldeNor_List_trip.txt")))
 
-        ' Listed again from the files, by their whole names, with the saved one chosen.
-        _SelMast = "Trip"
+        ' Listed again from the files, by their whole names in order, with the saved one chosen.
+        _SelMast = "trip"
         _FormOpt._MakeForm()
-        Assert.Equal({"Home", "M", "Trip"}, _Masters())
-        Assert.Equal("Trip", _FormOpt._LB_Master.SelectedItem)
+        Assert.Equal({"Home", "M", "trip"}, _Masters())
+        Assert.Equal("trip", _FormOpt._LB_Master.SelectedItem)
 
         _FormOpt._LB_Master.SelectedItem = "M"
         Assert.Equal({"A", "B"}, _FormMain._LB_Dir.Items.Cast(Of String)())
         _FormOpt._B_DelM.PerformClick()
-        Assert.Equal({"Home", "Trip"}, _Masters())
+        Assert.Equal({"Home", "trip"}, _Masters())
         Assert.False(IO.File.Exists(_Path("EldeNor_List_M.txt")))
         Assert.Empty(_FormMain._LB_Dir.Items)
     End Sub
