@@ -21,9 +21,11 @@ Partial Public Class FormMain
     Friend WithEvents _KMH As New OzKMHook.MyKeyMouseHook
 
     Public Sub New()
-        ' Me_Resize shows the form while it is built, and Mono raises Shown at once.
-        _FormMain = Me
+        ' Built minimized: Me_Resize would show a Normal form while it is built, and Mono would
+        ' raise Shown, which reads the settings, at once.
+        WindowState = FormWindowState.Minimized
         InitializeComponent()
+        WindowState = FormWindowState.Normal
     End Sub
 
     Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -89,14 +89,12 @@ Public Module ModMain
         _FormOpt = New FormOpt
         _PicSts = True
         _FormPic.Show()
-        ' FormMain joins itself: under Mono its Shown, which reads the settings, comes while it is built.
+        ' FormMain reads the settings once it is shown (Me_Shown).
         _FormMain = New FormMain
         _hMain = _FormMain.Handle
         _hCfg = _FormOpt.Handle
-        _FormMain._NI.Icon = If(_RunSts, _NI_IconT, _NI_IconN)
+        _FormMain._NI.Icon = _NI_IconN
         _FormMain._NI.Visible = True
-        ' The designer's TopMost comes after the settings.
-        _SetTopMain()
     End Sub
 
     ' A blank tray icon of one colour.
@@ -141,9 +139,13 @@ Public Module ModMain
 
         ' The saved size, grown only, as the main window's AutoSize does.
         _FormMain.Size = New Size(Math.Max(_MainW, _FormMain.Width), Math.Max(_MainH, _FormMain.Height))
+        ' Mono's AutoSize can leave the status bar below the client area.
+        If _FormMain._Sts.Bottom > _FormMain.ClientSize.Height Then _FormMain.ClientSize = New Size(_FormMain.ClientSize.Width, _FormMain._Sts.Bottom)
         _FormMain._Prg.Maximum = _IntTim
         Dim FilePos As Integer = _CurFilePos
         _FormOpt._SetVal()
+        ' The designer's TopMost gives way to メイン最前.
+        _SetTopMain()
         _FormOpt._MakeForm()
         With _FormMain
             If ._LB_Dir.Items.Count > 0 Then

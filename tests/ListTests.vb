@@ -1,5 +1,6 @@
 ' Master lists, folder lists and file lists, through the dialog's and the main window's handlers.
 Public Class ListTests
+    Inherits TestBase
 
     Private Function _Masters() As String()
         Return _FormOpt._LB_Master.Items.Cast(Of String)().ToArray()

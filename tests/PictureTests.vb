@@ -1,5 +1,6 @@
 ' OzPB, _SetImage, the picture window's zones and view keys, and the main window's settings.
 Public Class PictureTests
+    Inherits TestBase
 
     Private Function _Box(ByVal w As Integer, ByVal h As Integer) As OzPB
         Dim PB As New OzPB With {.Size = New Size(400, 300)}
@@ -9,45 +10,47 @@ Public Class PictureTests
 
     <Fact>
     Public Sub _OzPB_FitsAlignsAndTurnsTheImage()
-        Dim PB As OzPB = _Box(200, 100)
-        PB.OzAlignHightCenter = True
-        PB.OzAlignWidthCenter = True
-        PB.OzInnerFit = True
-        Assert.Equal(2.0F, PB.OzCurrentScale)
-        Assert.Equal(New Rectangle(0, 50, 400, 200), PB.OzDisplayRectangle)
+        Using PB As OzPB = _Box(200, 100)
+            PB.OzAlignHightCenter = True
+            PB.OzAlignWidthCenter = True
+            PB.OzInnerFit = True
+            Assert.Equal(2.0F, PB.OzCurrentScale)
+            Assert.Equal(New Rectangle(0, 50, 400, 200), PB.OzDisplayRectangle)
 
-        PB.OzInnerFit = False
-        PB.OzOuterFit = True
-        PB.OzAlignRight = True
-        PB.OzAlignBottom = True
-        Assert.False(PB.OzAlignWidthCenter)
-        Assert.Equal(3.0F, PB.OzCurrentScale)
-        Assert.Equal(New Rectangle(-200, 0, 600, 300), PB.OzDisplayRectangle)
+            PB.OzInnerFit = False
+            PB.OzOuterFit = True
+            PB.OzAlignRight = True
+            PB.OzAlignBottom = True
+            Assert.False(PB.OzAlignWidthCenter)
+            Assert.Equal(3.0F, PB.OzCurrentScale)
+            Assert.Equal(New Rectangle(-200, 0, 600, 300), PB.OzDisplayRectangle)
 
-        ' Neither fit: the image's own size, here in the top left corner.
-        PB.OzOuterFit = False
-        PB.OzAlignTop = True
-        PB.OzAlignLeft = True
-        Assert.Equal(New Rectangle(0, 0, 200, 100), PB.OzDisplayRectangle)
+            ' Neither fit: the image's own size, here in the top left corner.
+            PB.OzOuterFit = False
+            PB.OzAlignTop = True
+            PB.OzAlignLeft = True
+            Assert.Equal(New Rectangle(0, 0, 200, 100), PB.OzDisplayRectangle)
+        End Using
     End Sub
 
     <Fact>
     Public Sub _OzPB_LoadsAFileWithoutLockingItAndTurnsIt()
         _Fresh()
-        Dim PB As New OzPB With {.Size = New Size(400, 300), .OzInnerFit = True}
-        Dim Changes As Integer = 0
-        AddHandler PB.OzImageFileChanged, Sub(s, e) Changes += 1
-        PB.OzImageFile = _Path("A/a2.png")
-        PB.OzRotateRight = True
-        Assert.Equal(New Size(500, 300), PB.OzSrcBitmap.Size)
-        Assert.Equal(New Size(300, 500), PB.OzImageSize)
-        Assert.Equal(New Rectangle(0, 0, 400, 240), PB.OzDisplayRectangle)
+        Using PB As New OzPB With {.Size = New Size(400, 300), .OzInnerFit = True}
+            Dim Changes As Integer = 0
+            AddHandler PB.OzImageFileChanged, Sub(s, e) Changes += 1
+            PB.OzImageFile = _Path("A/a2.png")
+            PB.OzRotateRight = True
+            Assert.Equal(New Size(500, 300), PB.OzSrcBitmap.Size)
+            Assert.Equal(New Size(300, 500), PB.OzImageSize)
+            Assert.Equal(New Rectangle(0, 0, 400, 240), PB.OzDisplayRectangle)
 
-        PB.OzImageFile = _Path("A/a1.jpg")
-        PB.OzImageFile = _Path("A/a1.jpg")
-        Assert.Equal(2, Changes)
-        IO.File.Delete(_Path("A/a1.jpg"))
-        Assert.False(IO.File.Exists(_Path("A/a1.jpg")))
+            PB.OzImageFile = _Path("A/a1.jpg")
+            PB.OzImageFile = _Path("A/a1.jpg")
+            Assert.Equal(2, Changes)
+            IO.File.Delete(_Path("A/a1.jpg"))
+            Assert.False(IO.File.Exists(_Path("A/a1.jpg")))
+        End Using
     End Sub
 
     <Fact>

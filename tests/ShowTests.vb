@@ -1,5 +1,6 @@
 ' The slideshow, moving by hand, Delete, the double-click, hiding and showing.
 Public Class ShowTests
+    Inherits TestBase
 
     Private Function _Shown() As String
         Return _FormMain._LB_Dir.SelectedItem & "/" & _FormMain._LB_File.SelectedItem
@@ -52,7 +53,7 @@ Public Class ShowTests
     End Sub
 
     <Fact>
-    Public Sub _StartRun_ResumesWhereTheLastRunStoppedOnlyWhenAsked()
+    Public Sub _StartRun_ResumesWhereTheLastRunStoppedOnlyWhenAskedAndMinimizes()
         _Fresh("_SelMast=M", "_StartRun=True", "_CurDirPos=2", "_CurFilePos=2")
         Assert.True(_RunSts)
         Assert.Equal("B/b2.jpg", _Shown())
@@ -61,12 +62,15 @@ Public Class ShowTests
         _Feed()
         Assert.Equal("A/a1.jpg", _Shown())
 
-        _Fresh("_SelMast=M", "_StartRun=True", "_StartCont=False", "_CurDirPos=2", "_CurFilePos=2")
+        _Fresh("_SelMast=M", "_StartRun=True", "_StartCont=False", "_CurDirPos=2", "_CurFilePos=2", "_StartMin=True")
         Assert.Equal("B/b1.png", _Shown())
         _Feed()
         Assert.Equal("B/b1.png", _Shown())
         _Feed()
         Assert.Equal("B/b2.jpg", _Shown())
+        ' 起動時最小化
+        Assert.Equal(FormWindowState.Minimized, _FormMain.WindowState)
+        Assert.True(_FormPic.Visible)
     End Sub
 
     <Fact>

@@ -1,10 +1,12 @@
 ' The start, the settings file and the log.
 Public Class StartTests
+    Inherits TestBase
 
     <Fact>
     Public Sub _Start_JoinsTheFormsAndAppliesTheSavedSettings()
         _Fresh("_SelMast=M", "_IntTim=7", "_MainOpa=80")
         Assert.True(_FormMain.Visible)
+        Assert.InRange(_FormMain._Sts.Bottom, 0, _FormMain.ClientSize.Height)
         Assert.True(_FormPic.Visible)
         Assert.True(_PicSts)
         Assert.True(_FormMain._NI.Visible)

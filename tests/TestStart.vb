@@ -27,14 +27,7 @@ Friend Module TestStart
 
     ' Ends the running forms and starts again in the same program folder.
     Friend Sub _Restart()
-        If _FormMain IsNot Nothing Then
-            _FormMain._Tim.Stop()
-            _FormMain.Close()
-            _FormMain.Dispose()
-            _FormOpt.Dispose()
-            _FormPic.Dispose()
-        End If
-        _FormMain = Nothing
+        _End()
         _RunSts = False
         _InFade = False
         _Inzed = False
@@ -42,7 +35,19 @@ Friend Module TestStart
         _SelFile = Nothing
         _NextFile = Nothing
         _MyPass = _Dir
+        ' Sub Main's Application.Run shows the main window.
         _Start()
+        _FormMain.Show()
+    End Sub
+
+    Friend Sub _End()
+        If _FormMain Is Nothing Then Return
+        _FormMain._Tim.Stop()
+        _FormMain.Close()
+        _FormMain.Dispose()
+        _FormOpt.Dispose()
+        _FormPic.Dispose()
+        _FormMain = Nothing
     End Sub
 
     Friend Function _Path(ByVal name As String) As String
@@ -78,3 +83,12 @@ Friend Module TestStart
     End Function
 
 End Module
+
+' Each test ends the forms it started, so that none is left to Mono's finalizers at the end.
+Public MustInherit Class TestBase
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _End()
+    End Sub
+End Class
