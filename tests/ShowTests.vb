@@ -99,6 +99,9 @@ Public Class ShowTests
         _FormMain._LB_File.SelectedIndex = 1
         _PicKey(Keys.Delete)
         Assert.False(IO.File.Exists(_Path("A/a2.png")))
+        Dim Trash As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Trash")
+        Assert.Contains(IO.Directory.GetFiles(IO.Path.Combine(Trash, "info"), "a2*.trashinfo"),
+                        Function(F) IO.File.ReadAllText(F).Contains("Path=" & _Path("A/a2.png")))
         Assert.Equal({"a1.jpg", "a3_skip.jpg"}, _FormMain._LB_File.Items.Cast(Of String)())
         Assert.Equal(_Path("A/a3_skip.jpg"), _SelFile)
 
