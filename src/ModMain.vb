@@ -131,9 +131,8 @@ Public Module ModMain
             Next
         End If
         For Each D As String In _IniDef
-            Dim K As String = D.Substring(0, D.IndexOf("="c))
-            Dim FI As Reflection.FieldInfo = GetType(ModMain).GetField(K)
-            Dim V As String = If(Ini.ContainsKey(K), Ini(K), D.Substring(K.Length + 1))
+            Dim FI As Reflection.FieldInfo = _IniField(D)
+            Dim V As String = If(Ini.ContainsKey(FI.Name), Ini(FI.Name), D.Substring(FI.Name.Length + 1))
             FI.SetValue(Nothing, ComponentModel.TypeDescriptor.GetConverter(FI.FieldType).ConvertFromInvariantString(V))
         Next
 
@@ -160,12 +159,16 @@ Public Module ModMain
     Public Sub _Write_Ini()
         Dim L As New List(Of String)
         For Each D As String In _IniDef
-            Dim K As String = D.Substring(0, D.IndexOf("="c))
-            Dim FI As Reflection.FieldInfo = GetType(ModMain).GetField(K)
-            L.Add(K & "=" & ComponentModel.TypeDescriptor.GetConverter(FI.FieldType).ConvertToInvariantString(FI.GetValue(Nothing)))
+            Dim FI As Reflection.FieldInfo = _IniField(D)
+            L.Add(FI.Name & "=" & ComponentModel.TypeDescriptor.GetConverter(FI.FieldType).ConvertToInvariantString(FI.GetValue(Nothing)))
         Next
         IO.File.WriteAllLines(IO.Path.Combine(_MyPass, "EldeNor.ini"), L)
     End Sub
+
+    ' The setting that a "key=default" of _IniDef names.
+    Private Function _IniField(ByVal def As String) As Reflection.FieldInfo
+        Return GetType(ModMain).GetField(def.Substring(0, def.IndexOf("="c)))
+    End Function
 #End Region
 
 #Region " マスターリスト/フォルダ/ファイル "
