@@ -51,7 +51,7 @@ Public Class OzPB
 
     ''' <summary>
     ''' Loads the image through a copy in memory, so the file stays free to delete. "" clears it.
-    ''' A path other than the last raises OzImageFileChanged.
+    ''' The path already loaded isn't read again; a path other than the last raises OzImageFileChanged.
     ''' </summary>
     Public Property OzImageFile As String
         Get
@@ -59,6 +59,7 @@ Public Class OzPB
         End Get
         Set(ByVal value As String)
             Dim Changed As Boolean = If(value, "") <> _File
+            If Not Changed AndAlso _Org IsNot Nothing Then Return
             _File = If(value, "")
             _Org = Nothing
             If _File <> "" Then
