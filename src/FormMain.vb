@@ -230,8 +230,8 @@ Partial Public Class FormMain
                     _HidePicClick()
                 Else
                     If Not (Me.Visible AndAlso Me.WindowState <> FormWindowState.Minimized) Then
-                        Me.Visible = True
                         WindowState = FormWindowState.Normal
+                        Me.Visible = True
                     End If
                 End If
             End If
@@ -587,8 +587,8 @@ Partial Public Class FormMain
                         _HidePicClick()
                     Else
                         If Not (Me.Visible AndAlso Me.WindowState <> FormWindowState.Minimized) Then
-                            Me.Visible = True
                             WindowState = FormWindowState.Normal
+                            Me.Visible = True
                         End If
                     End If
                 Case Else

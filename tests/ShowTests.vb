@@ -157,6 +157,14 @@ Public Class ShowTests
         Assert.False(_FormPic.Visible)
         _Raise(_FormMain, "_NI_MouseDown", _FormMain._NI, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.True(_FormPic.Visible)
+        ' With the picture shown, one click or one Pause brings the main window back.
+        _Raise(_FormMain, "_NI_MouseDown", _FormMain._NI, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.True(_FormMain.Visible)
+        Assert.Equal(FormWindowState.Normal, _FormMain.WindowState)
+        _FormMain._B_HideMain.PerformClick()
+        Assert.True(_FormMain._KMH.PreFilterMessage(Pause))
+        Assert.True(_FormMain.Visible)
+        Assert.Equal(FormWindowState.Normal, _FormMain.WindowState)
     End Sub
 
 End Class
