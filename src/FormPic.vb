@@ -424,7 +424,7 @@ Public Class FormPic
 #End Region
 
 #Region "スクロール"
-    Private Sub _PB_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _PB.MouseWheel
+    Private Sub _PB_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _PB.MouseWheel, MyBase.MouseWheel
         Try
             ' A positive delta, meaning the wheel is turned away from the user, moves up the list.
             ' Zero or negative moves down.
@@ -433,6 +433,9 @@ Public Class FormPic
             Else
                 _FormMain._LBDn()
             End If
+            ' Mono hands the wheel to the focused form; where the picture box gets it, it is
+            ' handled here, so that it isn't handed on to the form as well.
+            If TypeOf e Is HandledMouseEventArgs Then CType(e, HandledMouseEventArgs).Handled = True
         Catch ex As Exception
             _LogOut(ex)
         End Try

@@ -80,8 +80,15 @@ Public Class ShowTests
         Assert.Equal("B/b2.jpg", _Shown())
         _PicKey(Keys.Down)
         Assert.Equal("A/a1.jpg", _Shown())
-        _Raise(_FormPic, "_PB_MouseWheel", _FormPic._PB, New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120))
+        ' The wheel arrives at the focused form here; where the picture box gets it, it stops there.
+        Dim Wheel As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Wheel.Invoke(_FormPic, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
         Assert.Equal("A/a2.png", _Shown())
+        Dim OnPB As New HandledMouseEventArgs(MouseButtons.None, 0, 0, 0, 120)
+        Wheel.Invoke(_FormPic._PB, {OnPB})
+        Assert.Equal("A/a1.jpg", _Shown())
+        Assert.True(OnPB.Handled)
+        Wheel.Invoke(_FormPic, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
         Assert.Equal("300 x 500 ( 2 / 2 )", _FormMain._Sts1.Text)
 
         ' Down on the file list's last file: the list can't move, so KeyUp goes on to the next folder.
