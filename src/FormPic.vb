@@ -163,6 +163,11 @@ Public Class FormPic
                         If _DelPos < _FormMain._LB_File.Items.Count Then _FormMain._LB_File.SelectedIndex = _DelPos
                     End If
             End Select
+            ' Mono's balloon tip takes the keys from the form while it shows; they are taken back.
+            Select Case e.KeyCode
+                Case Keys.I, Keys.O, Keys.R, Keys.L, Keys.H, Keys.V, Keys.N, Keys.Delete
+                    Focus()
+            End Select
         Catch ex As Exception
             _LogOut(ex)
         End Try
@@ -319,6 +324,7 @@ Public Class FormPic
                             _FormMain._NI.Icon = _NI_IconN
                         End If
                         _SetImage()
+                        Focus()
                     End If
                 ElseIf _UpRect.Contains(PT) Then
                     If _InFade = False Then

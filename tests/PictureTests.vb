@@ -108,9 +108,11 @@ Public Class PictureTests
 
         Dim Up As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
         Cursor.Position = New Point(R.X + 396, R.Y + 150)
+        _FormPic.Focus()
         _Raise(_FormPic, "_PB_MouseUp", _FormPic._PB, Up)
         Assert.Equal("O", _OvrFit)
         Assert.True(_FormPic._PB.OzOuterFit)
+        Assert.True(_FormPic.Focused)
         Cursor.Position = New Point(R.X + 200, R.Y + 250)
         _Raise(_FormPic, "_PB_MouseUp", _FormPic._PB, Up)
         Assert.Equal(_Path("A/a2.png"), _SelFile)
@@ -123,8 +125,11 @@ Public Class PictureTests
     Public Sub _ViewKeys_TurnMirrorAndFitTheImageUntilReset()
         _Fresh("_SelMast=M", "_SizeMode=B", "_BoxW=400", "_BoxH=300")
         Dim PB As OzPB = _FormPic._PB
+        _FormPic.Focus()
         _PicKey(Keys.R)
         Assert.True(PB.OzRotateRight)
+        ' Mono's balloon took the keys; the picture window holds them still.
+        Assert.True(_FormPic.Focused)
         Assert.Equal(New Size(480, 640), PB.OzSrcBitmap.Size)
         _PicKey(Keys.H)
         Assert.False(PB.OzRotateRight)
