@@ -119,25 +119,33 @@ Public Class ShowTests
     End Sub
 
     <Fact>
-    Public Sub _DoubleClick_OpensTheFileInItsProgramAndStopsTheShow()
+    Public Sub _DoubleClick_OpensTheFileInTheDesktopsProgramAndStopsTheShow()
         _Fresh("_SelMast=M")
-        Dim Opener As String = _Path("open.sh")
-        IO.File.WriteAllText(Opener, "#!/bin/sh" & vbLf & "touch """ & _Path("opened") & """" & vbLf)
+        ' The desktop's opener, first on PATH: a script that notes what it is given.
+        Dim Opener As String = _Path("xdg-open")
+        IO.File.WriteAllText(Opener, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & _Path("opened") & """" & vbLf)
         Process.Start("chmod", "+x """ & Opener & """").WaitForExit()
-        _FormMain._B_Run.PerformClick()
-        _SelFile = Opener
-        Dim Dbl As New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)
-        _Raise(_FormPic, "_PB_MouseDoubleClick", _FormPic._PB, Dbl)
-        Assert.True(_FormMain._Tim.Enabled)
+        Dim PathWas As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", _Dir & IO.Path.PathSeparator & PathWas)
+        Try
+            _FormMain._B_Run.PerformClick()
+            Dim Dbl As New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)
+            _Raise(_FormPic, "_PB_MouseDoubleClick", _FormPic._PB, Dbl)
+            Assert.True(_FormMain._Tim.Enabled)
 
-        _FormOpt._ChkB_OpnDblClk.Checked = True
-        _Raise(_FormPic, "_PB_MouseDoubleClick", _FormPic._PB, Dbl)
-        Assert.False(_FormMain._Tim.Enabled)
-        For I As Integer = 1 To 50
-            If IO.File.Exists(_Path("opened")) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.True(IO.File.Exists(_Path("opened")))
+            _FormOpt._ChkB_OpnDblClk.Checked = True
+            _Raise(_FormPic, "_PB_MouseDoubleClick", _FormPic._PB, Dbl)
+            Assert.False(_FormMain._Tim.Enabled)
+            For I As Integer = 1 To 50
+                If IO.File.Exists(_Path("opened")) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Threading.Thread.Sleep(200)
+            Assert.Equal({_Path("A/a1.jpg")}, IO.File.ReadAllLines(_Path("opened")))
+            Assert.Equal("", _Log())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", PathWas)
+        End Try
     End Sub
 
     <Fact>
