@@ -106,8 +106,8 @@ Public Class FormOpt
 
 
             If _LB_Master.SelectedItems.Count > 0 Then
-                ' _CurMstIdx is kept equal to the selected row by _LB_Master_IndexChanged.
-                _LB_Master.Items.RemoveAt(_CurMstIdx)
+                ' The selected row: 追加 moves _CurMstIdx to the new master without selecting it.
+                _LB_Master.Items.RemoveAt(_LB_Master.SelectedIndex)
                 _SelMast = ""
                 _CurMstIdx = -1
                 _TB_Mst.Text = ""
@@ -502,6 +502,8 @@ Public Class FormOpt
         Try
 
 
+            ' Clearing the list or removing the selected master raises this event with index -1.
+            If _LB_Master.SelectedIndex = -1 Then Return
             _CurMstIdx = _LB_Master.SelectedIndex
             _SelMast = CStr(_LB_Master.SelectedItem)
             ' Tag is set before Text so that _TB_Mst_Changed sees equal values and does not clear

@@ -27,10 +27,18 @@ Public Class ListTests
 
         _FormOpt._LB_Master.SelectedItem = "M"
         Assert.Equal({"A", "B"}, _FormMain._LB_Dir.Items.Cast(Of String)())
+        ' 追加 leaves the selection where it was; 削除 removes the selected one.
+        _FormOpt._TB_Mst.Text = "new"
+        _FormOpt._B_AddM.PerformClick()
         _FormOpt._B_DelM.PerformClick()
-        Assert.Equal({"Home", "trip"}, _Masters())
+        Assert.Equal({"Home", "trip", "new"}, _Masters())
         Assert.False(IO.File.Exists(_Path("EldeNor_List_M.txt")))
         Assert.Empty(_FormMain._LB_Dir.Items)
+        ' A name typed after that is taken, and its folders can be added.
+        _FormOpt._TB_Mst.Text = "X"
+        Assert.Equal("X", _SelMast)
+        Assert.True(_FormOpt._B_AddL.Enabled)
+        Assert.Equal("", _Log())
     End Sub
 
     <Fact>
