@@ -201,8 +201,8 @@ Public Class FormPic
                             wp.hwndInsertAfter = 1
                         Case "N" 'HWND_NOTOPMOST=-2
                             wp.hwndInsertAfter = -2
-                        Case "T" 'HWND_TOPMOST=0
-                            wp.hwndInsertAfter = 0    'HWND_TOPMOST
+                        Case "T" 'HWND_TOPMOST=-1
+                            wp.hwndInsertAfter = -1    'HWND_TOPMOST
                     End Select
                 End If
                 ' WINDOWPOS is read as a copy, so the change takes effect only once it is written

@@ -169,6 +169,14 @@ Public Class PictureTests
         Assert.Equal(0.5, _FormMain.Opacity, 2)
         _FormOpt._RB_ZOrd_Top.Checked = True
         Assert.True(_FormPic.TopMost)
+        ' Where Windows asks where the picture goes, with neither other window shown: topmost.
+        _FormMain.Hide()
+        Dim WP As IntPtr = Runtime.InteropServices.Marshal.AllocHGlobal(Runtime.InteropServices.Marshal.SizeOf(GetType(WINDOWPOS)))
+        Runtime.InteropServices.Marshal.StructureToPtr(New WINDOWPOS, WP, False)
+        GetType(FormPic).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
+            _FormPic, {Message.Create(_FormPic.Handle, WM_WINDOWPOSCHANGING, IntPtr.Zero, WP)})
+        Assert.Equal(New IntPtr(-1), CType(Runtime.InteropServices.Marshal.PtrToStructure(WP, GetType(WINDOWPOS)), WINDOWPOS).hwndInsertAfter)
+        Runtime.InteropServices.Marshal.FreeHGlobal(WP)
     End Sub
 
 End Class
