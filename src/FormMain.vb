@@ -393,6 +393,15 @@ Partial Public Class FormMain
         End Try
     End Sub
 
+    Private Sub _LB_File_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles _LB_File.KeyDown
+        Try
+            ' A selection changed before the key (a click, the show) is not the key's own move.
+            _IdxChg = False
+        Catch ex As System.Exception
+            _LogOut(ex)
+        End Try
+    End Sub
+
     Private Sub _LB_File_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles _LB_File.KeyUp
         Try
 
@@ -442,6 +451,7 @@ Partial Public Class FormMain
             If Not _RunSts Then
                 _RunSts = True
                 _B_Run.Text = "止"
+                _NI.Icon = _NI_IconT
                 _ErpTtl = 0.0
                 _Tim.Start()
                 If Not _PicSts Then
@@ -463,6 +473,7 @@ Partial Public Class FormMain
                 _B_Run.Text = "始"
                 _Tim.Stop()
                 _Prg.Value = 0
+                _NI.Icon = _NI_IconN
             End If
         Catch ex As System.Exception
             _LogOut(ex)
@@ -485,6 +496,7 @@ Partial Public Class FormMain
                     _B_Run.Text = "始"
                     _Tim.Stop()
                     _Prg.Value = 0
+                    _NI.Icon = _NI_IconN
 
                 End If
             End If
@@ -694,6 +706,7 @@ Partial Public Class FormMain
                     _B_Run.Text = "始"
                     _Tim.Stop()
                     _Prg.Value = 0
+                    _NI.Icon = _NI_IconN
 
                 End If
             Else

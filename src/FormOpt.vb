@@ -850,6 +850,7 @@ Public Class FormOpt
 
 
         Catch Ex As Exception
+            _InSet = False
             _LogOut(Ex)
         End Try
 

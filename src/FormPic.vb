@@ -287,6 +287,7 @@ Public Class FormPic
             PS.StartInfo.FileName = _SelFile
             PS.StartInfo.Arguments = ""
             PS.Start()
+            PS.Dispose()
         Catch ex As Exception
             _LogOut(ex)
         End Try
@@ -419,6 +420,9 @@ Public Class FormPic
     Private Sub _PB_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles _PB.Resize
         Try
             ' The fade buffers are recreated at the new size so they always match the picture.
+            If _FdBMP1 IsNot Nothing Then _FdBMP1.Dispose()
+            If _FdBMP2 IsNot Nothing Then _FdBMP2.Dispose()
+            If _FdBMP3 IsNot Nothing Then _FdBMP3.Dispose()
             _FdBMP1 = New Bitmap(_PB.Width, _PB.Height)
             _FdBMP2 = New Bitmap(_PB.Width, _PB.Height)
             _FdBMP3 = New Bitmap(_PB.Width, _PB.Height)
