@@ -5,7 +5,6 @@ Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 Imports System.Drawing.Drawing2D
 
-Imports ozPB
 Imports OzUD
 Imports OzDirTV
 
