@@ -32,7 +32,7 @@ Partial Public Class FormMain
             ' ----------------------------------------------------
             '   MainFormが最初に表示される前に実行し、初期化
             ' ----------------------------------------------------
-            _MainRect = DirectCast(Me, System.Windows.Forms.Control).Bounds
+            _MainRect = Me.Bounds
             ' Overrides the designer's 96.
             _SC1.SplitterDistance = 86
             _NoChk = False
@@ -94,7 +94,7 @@ Partial Public Class FormMain
             ' iniを読込み値を設定
             _Read_Ini()
 
-            _MainRect = DirectCast(Me, System.Windows.Forms.Control).Bounds
+            _MainRect = Me.Bounds
 
             ' 最小化スタート
             If _StartMin Then WindowState = FormWindowState.Minimized
@@ -127,8 +127,7 @@ Partial Public Class FormMain
             ' key, or the menu.
             If WindowState = FormWindowState.Normal Then
                 If Not Me.Visible Then Me.Visible = True
-                _MainRect = DirectCast(Me, System.Windows.Forms.Control).Bounds
-                _MainRect = DirectCast(Me, System.Windows.Forms.Control).Bounds
+                _MainRect = Me.Bounds
                 _MainW = Me.Width
                 _MainH = Me.Height
             ElseIf WindowState = FormWindowState.Minimized Then
@@ -142,7 +141,7 @@ Partial Public Class FormMain
 
     Private Sub Me_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.LocationChanged
         Try
-            _MainRect = DirectCast(Me, System.Windows.Forms.Control).Bounds
+            _MainRect = Me.Bounds
 
         Catch ex As System.Exception
             _LogOut(ex)
