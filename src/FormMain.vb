@@ -173,16 +173,15 @@ Partial Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Adjusts the Z-order of every move/resize before it takes effect. &amp;H46 is
-    ''' WM_WINDOWPOSCHANGING and &amp;H84 is WM_NCHITTEST; the message is still passed to the base
-    ''' class afterwards.
+    ''' Adjusts the Z-order of every move/resize before it takes effect (WM_WINDOWPOSCHANGING).
+    ''' &amp;H84 is WM_NCHITTEST; the message is still passed to the base class afterwards.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Try
 
 
             'WindowsMessage
-            If m.Msg = &H46 Then
+            If m.Msg = WM_WINDOWPOSCHANGING Then
                 Dim wndp As WINDOWPOS = DirectCast(Marshal.PtrToStructure(m.LParam, GetType(WINDOWPOS)), WINDOWPOS)
 
                 If Me.WindowState = FormWindowState.Maximized Then
@@ -572,10 +571,10 @@ Partial Public Class FormMain
     Private Sub _KMHook_KeyDown(ByVal sender As Object, ByVal e As OzKMHook.MyHookEventArgs) Handles _KMH.KeyDown
         Try
 
-            ' 19 is the Pause key. KeyDown is marked handled as well, so the key press is
-            ' swallowed and the toggle happens only once, on KeyUp.
+            ' KeyDown of the Pause key is marked handled as well, so the key press is swallowed
+            ' and the toggle happens only once, on KeyUp.
             Select Case e.vkCode
-                Case 19
+                Case Keys.Pause
                     e.Handled = True
                 Case Else
 
@@ -589,7 +588,7 @@ Partial Public Class FormMain
     Private Sub _KMHook_KeyUp(ByVal sender As Object, ByVal e As OzKMHook.MyHookEventArgs) Handles _KMH.KeyUp
         Try
             Select Case e.vkCode
-                Case 19
+                Case Keys.Pause
                     e.Handled = True
                     ' If the picture window is hidden or minimized, the picture toggle runs.
                     ' Otherwise the main form is restored if it is hidden.
