@@ -28,7 +28,6 @@ Public Class FormPic
             ' Fuchsia is also the TransparencyKey, so the form background becomes see-through.
             ' Combined with a transparent _PB, only the image itself is drawn on screen.
             BackColor = Color.Fuchsia
-            Dim H As IntPtr = Handle
 
             KeyPreview = True
 
