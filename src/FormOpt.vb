@@ -50,13 +50,11 @@ Public Class FormOpt
         Try
 
             Dim _Name As String
-            Dim _Full As String
 
 
             _LB_Master.Items.Clear()
             For Each _FullName As String In IO.Directory.GetFiles(_MyPass, "EldeNor_List_*.txt").OrderBy(Function(F) F, StringComparer.OrdinalIgnoreCase)
-                _Full = _FullName
-                _Name = System.IO.Path.GetFileNameWithoutExtension(_Full).Substring(13)
+                _Name = System.IO.Path.GetFileNameWithoutExtension(_FullName).Substring(13)
                 If _Name <> "" Then
                     _LB_Master.Items.Add(_Name)
                     ' Setting SelectedIndex raises _LB_Master_IndexChanged, which loads that
