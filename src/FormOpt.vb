@@ -665,7 +665,7 @@ Public Class FormOpt
             If _FormMain Is Nothing Then Return
             _MainOpa = Convert.ToInt32(_UD_MainOpa.Value)
             ' The control holds a percentage, while Opacity takes 0 to 1. For example, 75 becomes
-            ' 0.75, and 0 makes the dialog fully transparent.
+            ' 0.75, and 0 makes the main window fully transparent.
             _FormMain.Opacity = _MainOpa / 100
 
         Catch Ex As Exception
